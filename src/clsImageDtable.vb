@@ -227,7 +227,7 @@ Public Class clsImageDtable
                         ' Image.FromFile keeps the file locked until the image is disposed.
                         ' Copying into a new Bitmap and disposing the original frees the file
                         ' while the table keeps the copy.
-                        bmp2 = CType(Image.FromFile(sImagesFolder & "\" & sFileName), Bitmap)
+                        bmp2 = CType(Image.FromFile(IO.Path.Combine(sImagesFolder, sFileName)), Bitmap)
 
                         dr("Pic") = New Bitmap(bmp2)
                         bmp2.Dispose()

@@ -339,6 +339,29 @@ Partial Public Class frmAircraftMaintListBasic
 
 
     ''' <summary>
+    ''' Deletes the aircraft with this Mode S from the Aircraft table. Returns True when a row was
+    ''' deleted; otherwise sfnError says why.
+    ''' </summary>
+    Private Function fnDatabaseDelete(ByVal sModeS As String, ByRef sfnError As String) As Boolean
+        fnDatabaseDelete = False
+        Try
+            subBScheckConnection(sfnError)
+            If sfnError <> "" Then Exit Function
+            Using cmd As New System.Data.SQLite.SQLiteCommand("Delete From Aircraft Where ModeS = @ModeS", gAppVars.cnnSBSconn)
+                cmd.Parameters.AddWithValue("@ModeS", sModeS)
+                If cmd.ExecuteNonQuery() > 0 Then
+                    fnDatabaseDelete = True
+                Else
+                    sfnError = "ModeS """ & sModeS & """ was not found in the BaseStation ""Aircraft"" table."
+                End If
+            End Using
+        Catch ex As Exception
+            sfnError = "Error " & ex.Message & " in fnDatabaseDelete"
+        End Try
+    End Function
+
+
+    ''' <summary>
     ''' Returns True only for a non-blank registration of at least 3 characters that is not "NOT
     ''' FOUND". Otherwise sErrorMessage says why.
     ''' </summary>

@@ -729,6 +729,17 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub DataGridX_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles DataGridX.CellFormatting
+
+        ' An image column with no image holds DBNull, which cannot be painted as an Image, so the
+        ' cell gets Nothing and stays blank.
+        If TypeOf e.Value Is DBNull AndAlso TypeOf DataGridX.Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
+            e.Value = Nothing
+            e.FormattingApplied = True
+        End If
+
+    End Sub
+
     Private Sub DataGridX_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles DataGridX.ColumnWidthChanged
 
         Try

@@ -367,6 +367,7 @@ Partial Class frmMain
         '
         'Country
         '
+        Me.Country.DataPropertyName = "Country"
         Me.Country.HeaderText = "Country"
         Me.Country.Name = "Country"
         Me.Country.ReadOnly = True

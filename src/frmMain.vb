@@ -66,7 +66,6 @@ Partial Public Class frmMain
     Friend WithEvents _ctxGXM_97 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _ctxGXM_98 As System.Windows.Forms.ToolStripMenuItem
 
-    Public bctxGXselchange As Boolean
     ''' <summary>
     ''' frmAM is not declared WithEvents, so its events cannot be bound with Handles clauses in this
     ''' class; any handler has to be attached with AddHandler and detached again with RemoveHandler.

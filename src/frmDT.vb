@@ -1,0 +1,4 @@
+Public Class frmDT
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class frmImages
+    Inherits System.Windows.Forms.Form
+
+End Class
