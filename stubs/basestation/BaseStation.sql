@@ -1,6 +1,7 @@
 -- Stand-in for the Aircraft table of BaseStation's own BaseStation.sqb (BaseStation is a Windows
 -- program, not here). Written from the columns that Mode-S Tweaker reads and writes, with a few
--- sample aircraft. Make the database with:
+-- sample aircraft. The program writes every flag as 0 or 1, so the flags are never NULL. Make the
+-- database with:
 --   sqlite3 stubs/basestation/BaseStation.sqb < stubs/basestation/BaseStation.sql
 CREATE TABLE Aircraft (
     AircraftID INTEGER PRIMARY KEY AUTOINCREMENT NOT NULL,
@@ -31,17 +32,17 @@ CREATE TABLE Aircraft (
     CofACategory VARCHAR(30),
     CofAExpiry VARCHAR(10),
     UserNotes VARCHAR(300),
-    Interested BOOLEAN,
+    Interested BOOLEAN NOT NULL DEFAULT 0,
     UserTag VARCHAR(5),
     InfoURL VARCHAR(150),
     PictureURL1 VARCHAR(150),
     PictureURL2 VARCHAR(150),
     PictureURL3 VARCHAR(150),
-    UserBool1 BOOLEAN,
-    UserBool2 BOOLEAN,
-    UserBool3 BOOLEAN,
-    UserBool4 BOOLEAN,
-    UserBool5 BOOLEAN,
+    UserBool1 BOOLEAN NOT NULL DEFAULT 0,
+    UserBool2 BOOLEAN NOT NULL DEFAULT 0,
+    UserBool3 BOOLEAN NOT NULL DEFAULT 0,
+    UserBool4 BOOLEAN NOT NULL DEFAULT 0,
+    UserBool5 BOOLEAN NOT NULL DEFAULT 0,
     UserString1 VARCHAR(20),
     UserString2 VARCHAR(20),
     UserString3 VARCHAR(20),
@@ -57,10 +58,10 @@ CREATE TABLE Aircraft (
 
 INSERT INTO Aircraft (FirstCreated, LastModified, ModeS, ModeSCountry, Country, Registration, Manufacturer, ICAOTypeCode, Type, SerialNo, RegisteredOwners, YearBuilt, Interested, UserBool1, UserInt1, UserString1, OperatorFlagCode) VALUES
     ('2024-03-01 10:15:00.000', '2024-03-02 08:00:00.000', '4007F1', 'United Kingdom', 'United Kingdom', 'G-EUUA', 'Airbus', 'A320', 'A320 232', '1661', 'British Airways', '2002', 1, 0, 7, 'LHR', 'BAW'),
-    ('2024-03-01 11:20:00.000', '2024-03-01 11:20:00.000', '3C6444', 'Germany', 'Germany', 'D-AIBA', 'Airbus', 'A319', 'A319 112', '4668', 'Lufthansa', '2011', 0, NULL, NULL, NULL, 'DLH'),
-    ('2024-03-02 09:05:00.000', '2024-03-05 17:45:00.000', '4CA2D1', 'Ireland', 'Ireland', 'EI-DCL', 'Boeing', 'B738', '737 8AS', '33561', 'Ryanair', '2004', NULL, NULL, NULL, NULL, 'RYR'),
+    ('2024-03-01 11:20:00.000', '2024-03-01 11:20:00.000', '3C6444', 'Germany', 'Germany', 'D-AIBA', 'Airbus', 'A319', 'A319 112', '4668', 'Lufthansa', '2011', 0, 0, NULL, NULL, 'DLH'),
+    ('2024-03-02 09:05:00.000', '2024-03-05 17:45:00.000', '4CA2D1', 'Ireland', 'Ireland', 'EI-DCL', 'Boeing', 'B738', '737 8AS', '33561', 'Ryanair', '2004', 0, 0, NULL, NULL, 'RYR'),
     ('2024-03-03 14:30:00.000', '2024-03-03 14:30:00.000', '3946E1', 'France', 'France', 'F-HBNA', 'Airbus', 'A320', 'A320 214', '4133', 'Air France', '2010', 1, 1, NULL, NULL, 'AFR'),
     ('2024-03-04 07:50:00.000', '2024-03-04 07:50:00.000', '484161', 'Netherlands', 'Netherlands', 'PH-BXA', 'Boeing', 'B738', '737 8K2', '29131', 'KLM', '1999', 0, 1, 42, 'AMS', 'KLM'),
-    ('2024-03-05 16:10:00.000', '2024-03-05 16:10:00.000', 'A0B1C2', 'United States', 'United States', 'N172SP', 'Cessna', 'C172', '172S Skyhawk', '172S8001', 'Private', '1998', NULL, NULL, NULL, NULL, NULL),
-    ('2024-03-06 12:00:00.000', '2024-03-06 12:00:00.000', '7C1234', 'Australia', NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL),
-    ('2024-03-07 18:25:00.000', '2024-03-07 18:25:00.000', 'E48BCE', 'Brazil', 'Brazil', 'PR-XBA', 'Embraer', 'E195', '190-200 IGW', '19000720', NULL, '2016', NULL, NULL, NULL, NULL, 'AZU');
+    ('2024-03-05 16:10:00.000', '2024-03-05 16:10:00.000', 'A0B1C2', 'United States', 'United States', 'N172SP', 'Cessna', 'C172', '172S Skyhawk', '172S8001', 'Private', '1998', 0, 0, NULL, NULL, NULL),
+    ('2024-03-06 12:00:00.000', '2024-03-06 12:00:00.000', '7C1234', 'Australia', NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 0, 0, NULL, NULL, NULL),
+    ('2024-03-07 18:25:00.000', '2024-03-07 18:25:00.000', 'E48BCE', 'Brazil', 'Brazil', 'PR-XBA', 'Embraer', 'E195', '190-200 IGW', '19000720', NULL, '2016', 0, 0, NULL, NULL, 'AZU');
