@@ -116,15 +116,15 @@ Public Class MainWindowTests
     <Fact>
     Public Sub NextStartRestoresSortAndColumns()
         Dim frm As frmMain = Start("<AllowNonFilteredSql>YES</AllowNonFilteredSql>",
-                                   "<DataGridX><SortCol>7</SortCol><SortAscending>YES</SortAscending><Col5>77,0,5</Col5></DataGridX>")
+                                   "<DataGridX><SortCol>6</SortCol><SortAscending>YES</SortAscending><Col5>77,0,5</Col5></DataGridX>")
 
-        Assert.Equal(7, gAppVars.iGridXSortCol)
+        Assert.Equal(6, gAppVars.iGridXSortCol)
         Assert.False(frm.DataGridX.Columns(5).Visible)
         Assert.False(CType(frm.ctx_mnuGX.Items(5), ToolStripMenuItem).Checked)
         Assert.Equal(77, frm.DataGridX.Columns(5).Width)
-        List(frm)
-        Assert.Equal("", CStr(frm.DataGridX.Rows(0).Cells(7).Value))
-        Assert.Equal("PR-XBA", CStr(frm.DataGridX.Rows(7).Cells(7).Value))
+        Assert.Empty(List(frm))
+        Assert.Equal("", CStr(frm.DataGridX.Rows(0).Cells(6).Value))
+        Assert.Equal("United States", CStr(frm.DataGridX.Rows(7).Cells(6).Value))
     End Sub
 
     <Fact>
