@@ -86,7 +86,7 @@ Public Class clsAircraftDtable
     End Function
     Public Function fnLoadAircraftTable(ByRef sfnError As String, sSQLWhere As String, sSortCol As String, sSortOrder As String) As Boolean
         fnLoadAircraftTable = True
-        Dim cmnd As SQLiteCommand
+        Dim cmnd As SQLiteCommand = Nothing
         Dim dTable As DataTable
         Dim oRow As DataRow
         Dim newRow As DataRow
@@ -106,8 +106,9 @@ Public Class clsAircraftDtable
             cmnd = New SQLiteCommand(sCmdSQL, gAppVars.cnnSBSconn)
 
             dTable = New DataTable
-            Dim sqlda As New SQLiteDataAdapter(cmnd)
-            sqlda.Fill(dTable)
+            Using sqlda As New SQLiteDataAdapter(cmnd)
+                sqlda.Fill(dTable)
+            End Using
 
             Me.Clear()
             For Each oRow In dTable.Rows
@@ -224,29 +225,29 @@ Public Class clsAircraftDtable
 
                 ' use a pesky try convert here because user fields get so polluted with garbage values
                 Dim sChkInt As String = oRow("userint1").ToString
-                Dim iChkInt As Integer = 0
-                If Int32.TryParse(sChkInt, iChkInt) = True Then
-                    newRow("UserInt1") = CInt(oRow("userint1").ToString)
+                Dim iChkInt As Long = 0
+                If Int64.TryParse(sChkInt, iChkInt) = True Then
+                    newRow("UserInt1") = CLng(oRow("userint1").ToString)
                 End If
                 Dim sChkInt2 As String = oRow("userint2").ToString
-                Dim iChkInt2 As Integer = 0
-                If Int32.TryParse(sChkInt2, iChkInt2) = True Then
-                    newRow("UserInt2") = CInt(oRow("userint2").ToString)
+                Dim iChkInt2 As Long = 0
+                If Int64.TryParse(sChkInt2, iChkInt2) = True Then
+                    newRow("UserInt2") = CLng(oRow("userint2").ToString)
                 End If
                 Dim sChkInt3 As String = oRow("userint3").ToString
-                Dim iChkInt3 As Integer = 0
-                If Int32.TryParse(sChkInt3, iChkInt3) = True Then
-                    newRow("UserInt3") = CInt(oRow("userint3").ToString)
+                Dim iChkInt3 As Long = 0
+                If Int64.TryParse(sChkInt3, iChkInt3) = True Then
+                    newRow("UserInt3") = CLng(oRow("userint3").ToString)
                 End If
                 Dim sChkInt4 As String = oRow("userint4").ToString
-                Dim iChkInt4 As Integer = 0
-                If Int32.TryParse(sChkInt4, iChkInt4) = True Then
-                    newRow("UserInt4") = CInt(oRow("userint4").ToString)
+                Dim iChkInt4 As Long = 0
+                If Int64.TryParse(sChkInt4, iChkInt4) = True Then
+                    newRow("UserInt4") = CLng(oRow("userint4").ToString)
                 End If
                 Dim sChkInt5 As String = oRow("userint5").ToString
-                Dim iChkInt5 As Integer = 0
-                If Int32.TryParse(sChkInt5, iChkInt5) = True Then
-                    newRow("UserInt5") = CInt(oRow("userint5").ToString)
+                Dim iChkInt5 As Long = 0
+                If Int64.TryParse(sChkInt5, iChkInt5) = True Then
+                    newRow("UserInt5") = CLng(oRow("userint5").ToString)
                 End If
 
                 newRow("OperatorFlagCode") = oRow("operatorflagcode").ToString
@@ -260,6 +261,7 @@ Public Class clsAircraftDtable
             fnLoadAircraftTable = False
             sfnError = ex.Message & " in fnLoadAircraftTable"
         Finally
+            If cmnd IsNot Nothing Then cmnd.Dispose()
             Cursor.Current = Cursors.Default
         End Try
 

@@ -187,7 +187,7 @@ Public Class clsImageDtable
             sfnError = ""
 
             Dim sFileName As String
-            Dim dr As DataRow
+            Dim dr As DataRow = Nothing
             Dim lKey As Long 'indexno
             Dim stProperName As String
             Dim stImageBmpFile As String
@@ -234,13 +234,14 @@ Public Class clsImageDtable
 
                         dr("ImageKeyProper") = stProperName
                         dr("ImageBmpFile") = sFileName
-                        ' A duplicate key is dropped by the empty catch below. Its index number
-                        ' was already used, so IndexNo can have gaps. Any other exception, such as
-                        ' an unreadable bitmap, leaves the loop through the outer catch, and
-                        ' earlier rows are kept.
+                        ' A duplicate key is dropped by the catch below, which disposes its bitmap.
+                        ' Its index number was already used, so IndexNo can have gaps. Any other
+                        ' exception, such as an unreadable bitmap, leaves the loop through the outer
+                        ' catch, and earlier rows are kept.
                         Me.Rows.Add(dr)
 
                     Catch ex As Data.ConstraintException
+                        CType(dr("Pic"), Bitmap).Dispose()
                     End Try
                 End If
                 sFileName = Dir()

@@ -103,14 +103,12 @@ Public Class clsXMLcontrols
 
                 ' Find the node.
                 Dim nde As Xml.XmlNode
-                ' Same as GetSettingXML: despite the name, a missing key is still added and the
-                ' file is saved.
+                ' Unlike GetSettingXML, a missing key is not added and the file is not saved.
                 nde = mDoc.SelectSingleNode("/MTcontrols/" & Section & "/" & Key)
 
-                ' Create the node with this default value if it is missing.
+                ' Return the default value if the node is missing.
                 If nde Is Nothing Then
                     GetSettingXMLdontAdd = DefaultValue
-                    SaveSettingXML(Section, Key, DefaultValue)
                     UsedDefault = True
                 Else
                     GetSettingXMLdontAdd = nde.InnerText

@@ -372,7 +372,7 @@ Partial Public Class frmAircraftMaintListBasic
             sErrorMessage = ""
             If Trim(txt2Registration.Text) = "" Then
                 sErrorMessage = "No Registration entered!"
-            ElseIf Len(txt2Registration.Text) < 3 Then
+            ElseIf Len(Trim(txt2Registration.Text)) < 3 Then
                 sErrorMessage = "Registration must be at least 3 characters!"
             Else
                 ' The text box itself is upper-cased here, even when the "NOT FOUND" check then

@@ -649,6 +649,10 @@ Partial Public Class frmMain
                     dtAircraftList = New clsAircraftDtable
                 End If
                 bQueryOK = dtAircraftList.fnLoadAircraftTable(sErrText, sWhere, sSortColumn, sSortAscending)
+                If Not bQueryOK Then
+                    MessageBox.Show(sErrText, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Try
+                End If
 
                 ' The databound Datagrid view grid & sort
                 ' The following seem necessary to stop the "NO longer visible" errors

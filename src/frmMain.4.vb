@@ -139,7 +139,7 @@ Partial Public Class frmMain
                 Else
                     ' With N0 the count shows with group separators, e.g. 25000 gives "25,000"
                     ' under an English culture.
-                    mtForms.frmMain._mnuS_3.Text = "Maximum No of Aircraft Rows is " & CInt(gAppVars.lSelectTopAircraftRows).ToString("N0")
+                    mtForms.frmMain._mnuS_3.Text = "Maximum No of Aircraft Rows is " & gAppVars.lSelectTopAircraftRows.ToString("N0")
                 End If
                 ' Zero is stored as "ALL"; any other count is stored as the number itself.
                 SaveXMLsetting("General", "SelectTopAircraftRows", IIf(gAppVars.lSelectTopAircraftRows = 0, "ALL", gAppVars.lSelectTopAircraftRows), True)

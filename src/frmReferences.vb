@@ -412,7 +412,7 @@ Public Class frmReferences
 
                     If txtTypesFolder.Text <> Path.Combine(SourceFolder, "OperatorFlags") Then
 
-                        cmdFlagsFolder.Focus()
+                        cmdTypesFolder.Focus()
                         MessageBox.Show("Type Silhouettes Folder does not match the BaseStation default!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
 
@@ -447,7 +447,7 @@ Public Class frmReferences
 
                     If txtOpersFolder.Text <> Path.Combine(SourceFolder, "OperatorFlags") Then
 
-                        cmdFlagsFolder.Focus()
+                        cmdOpersFolder.Focus()
                         MessageBox.Show("Operator Logos Folder does not match the BaseStation default!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
 
@@ -477,7 +477,8 @@ Public Class frmReferences
     End Sub
 
     ''' <summary>
-    ''' Runs on a worker thread. Label text goes through SetLabel_ThreadSafe. Steps run in a fixed
+    ''' Runs on a worker thread. Label text goes through SetLabel_ThreadSafe, and the controls are
+    ''' read through GetValue_ThreadSafe. Steps run in a fixed
     ''' order and stop at the first failure. Settings saved before that point stay saved in gAppVars
     ''' and the settings file, and later sections are left as they were.
     ''' </summary>
@@ -492,9 +493,9 @@ Public Class frmReferences
             System.Threading.Thread.Sleep(250)
 
             ' Do we need to update the BaseStation.sqb file location ?
-            If txtBaseStationDb.Text <> gAppVars.sBaseStationDb Then
+            If GetValue_ThreadSafe(Function() txtBaseStationDb.Text) <> gAppVars.sBaseStationDb Then
 
-                gAppVars.sBaseStationDb = txtBaseStationDb.Text
+                gAppVars.sBaseStationDb = GetValue_ThreadSafe(Function() txtBaseStationDb.Text)
                 SaveXMLsetting("General", "BaseStationDb", gAppVars.sBaseStationDb, True)
 
                 If Not fn_cnnStringsUpdateBaseStation(sErrorMsg) Then
@@ -508,18 +509,18 @@ Public Class frmReferences
             ' Enabled flags are stored as "YES" or "NO", and they are saved even when a section is
             ' disabled. Folder and file paths are saved only for enabled sections, so a disabled
             ' section keeps its last paths.
-            gAppVars.bBaseStationDefaults = chkBasestationDefaults.Checked
+            gAppVars.bBaseStationDefaults = GetValue_ThreadSafe(Function() chkBasestationDefaults.Checked)
             SaveXMLsetting("References", "BaseStationDefaults", IIf(gAppVars.bBaseStationDefaults, "YES", "NO"), True)
 
             SetLabel_ThreadSafe("Saving Country References")
             System.Threading.Thread.Sleep(250)
 
-            gAppVars.bCountryLogosEnabled = chkCountrysEnabled.Checked
+            gAppVars.bCountryLogosEnabled = GetValue_ThreadSafe(Function() chkCountrysEnabled.Checked)
             SaveXMLsetting("References", "CountryLogosEnabled", IIf(gAppVars.bCountryLogosEnabled, "YES", "NO"), True)
 
             If gAppVars.bCountryLogosEnabled Then
 
-                gAppVars.sCountryFolder = txtCountriesFolder.Text
+                gAppVars.sCountryFolder = GetValue_ThreadSafe(Function() txtCountriesFolder.Text)
                 SaveXMLsetting("References", "CountryFolder", gAppVars.sCountryFolder, True)
 
                 SetLabel_ThreadSafe("Loading Country Flag Images")
@@ -544,7 +545,7 @@ Public Class frmReferences
             ' countries file path is saved.
             If gAppVars.bCountryLogosEnabled Then
 
-                gAppVars.sCountriesFile = txtCountriesFile.Text
+                gAppVars.sCountriesFile = GetValue_ThreadSafe(Function() txtCountriesFile.Text)
                 SaveXMLsetting("References", "CountriesFile", gAppVars.sCountriesFile, True)
 
                 SetLabel_ThreadSafe("Loading Countries.dat File")
@@ -565,12 +566,12 @@ Public Class frmReferences
             SetLabel_ThreadSafe("Saving Type References")
             System.Threading.Thread.Sleep(250)
 
-            gAppVars.bTypesLogosEnabled = chkTypesEnabled.Checked
+            gAppVars.bTypesLogosEnabled = GetValue_ThreadSafe(Function() chkTypesEnabled.Checked)
             SaveXMLsetting("References", "TypesLogosEnabled", IIf(gAppVars.bTypesLogosEnabled, "YES", "NO"), True)
 
             If gAppVars.bTypesLogosEnabled Then
 
-                gAppVars.sTypesFolder = txtTypesFolder.Text
+                gAppVars.sTypesFolder = GetValue_ThreadSafe(Function() txtTypesFolder.Text)
                 SaveXMLsetting("References", "TypesFolder", gAppVars.sTypesFolder, True)
 
                 SetLabel_ThreadSafe("Loading Type Silhouette Images")
@@ -593,12 +594,12 @@ Public Class frmReferences
             SetLabel_ThreadSafe("Saving Operator References")
             System.Threading.Thread.Sleep(250)
 
-            gAppVars.bOpersLogosEnabled = chkOpersEnabled.Checked
+            gAppVars.bOpersLogosEnabled = GetValue_ThreadSafe(Function() chkOpersEnabled.Checked)
             SaveXMLsetting("References", "OpersLogosEnabled", IIf(gAppVars.bOpersLogosEnabled, "YES", "NO"), True)
 
             If gAppVars.bOpersLogosEnabled Then
 
-                gAppVars.sOpersFolder = txtOpersFolder.Text
+                gAppVars.sOpersFolder = GetValue_ThreadSafe(Function() txtOpersFolder.Text)
                 SaveXMLsetting("References", "OpersFolder", gAppVars.sOpersFolder, True)
 
                 SetLabel_ThreadSafe("Loading Operator Logos")
@@ -722,6 +723,13 @@ Public Class frmReferences
         Application.DoEvents()
 
     End Sub
+
+    ''' <summary>
+    ''' Returns what fnRead reads from the controls, read on the UI thread.
+    ''' </summary>
+    Public Function GetValue_ThreadSafe(ByVal fnRead As Func(Of Object)) As Object
+        Return Me.Invoke(fnRead)
+    End Function
 
 
 End Class

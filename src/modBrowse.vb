@@ -97,9 +97,8 @@ Module modBrowse
                 iTypeCount = iTypeCount + 1
                 If sDef = "WAV" Then iDefault = iTypeCount
             End If
-            ' This matches any description containing DAT, so "Access Databases" also adds the
-            ' .dat entry.
-            If sFT Like "*DAT*" Then
+            ' DATABASE is taken out first, so "Access Databases" does not also add the .dat entry.
+            If sFT.Replace("DATABASE", "") Like "*DAT*" Then
                 sFilter = sFilter & "SBS Country Files|*.dat|"
                 iTypeCount = iTypeCount + 1
                 If sDef = "DAT" Then iDefault = iTypeCount

@@ -245,9 +245,8 @@ Module modControls
             mtForms.frmMain._mnuS_1.Checked = gAppVars.bDefaultRegSearchAcft
             gAppVars.bAllowNonFilteredSql = IIf(GetXMLsetting("General", "AllowNonFilteredSql", "NO", mbDefaultUsedLast) = "YES", True, False)
             mtForms.frmMain._mnuS_2.Checked = gAppVars.bAllowNonFilteredSql
-            ' "ALL" maps to 0, shown as unlimited. Any other non-numeric text, or a value above
-            ' Integer.MaxValue in the CInt below, throws and fails the whole setup. Example: 5000
-            ' shows as "5,000".
+            ' "ALL" maps to 0, shown as unlimited. Any other non-numeric text, or a value outside
+            ' the Long range, throws and fails the whole setup. Example: 5000 shows as "5,000".
             sCheckVal = GetXMLsetting("General", "SelectTopAircraftRows", CType(gAppVars.lSelectTopAircraftRows, String), mbDefaultUsedLast)
             If sCheckVal = "ALL" Then
                 gAppVars.lSelectTopAircraftRows = 0
@@ -257,7 +256,7 @@ Module modControls
             If sCheckVal = "ALL" Then
                 mtForms.frmMain._mnuS_3.Text = "Maximum No of Aircraft Rows is unlimited"
             Else
-                mtForms.frmMain._mnuS_3.Text = "Maximum No of Aircraft Rows is " & CInt(gAppVars.lSelectTopAircraftRows).ToString("N0")
+                mtForms.frmMain._mnuS_3.Text = "Maximum No of Aircraft Rows is " & gAppVars.lSelectTopAircraftRows.ToString("N0")
             End If
 
 

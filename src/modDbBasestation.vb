@@ -379,19 +379,20 @@ ExitPoint:
 
             subBScheckConnection(sfnError)
 
-            Dim command As SQLiteCommand = New SQLiteCommand(sSQL, gAppVars.cnnSBSconn)
+            Using command As SQLiteCommand = New SQLiteCommand(sSQL, gAppVars.cnnSBSconn)
 
-            ' SingleRow reads at most one row. With no row, sSQLresultVal keeps the caller's value
-            ' and the function still returns True.
-            Dim reader As SQLiteDataReader = command.ExecuteReader(CommandBehavior.SingleRow)
+                ' SingleRow reads at most one row. With no row, sSQLresultVal keeps the caller's value
+                ' and the function still returns True.
+                Using reader As SQLiteDataReader = command.ExecuteReader(CommandBehavior.SingleRow)
 
-            While reader.Read
-                ' A NULL value cannot convert to String, so it ends in the Catch with "" and
-                ' False.
-                sSQLresultVal = reader.Item(0)
-            End While
+                    While reader.Read
+                        ' A NULL value cannot convert to String, so it ends in the Catch with "" and
+                        ' False, after the reader and command are closed.
+                        sSQLresultVal = reader.Item(0)
+                    End While
 
-            reader.Close()
+                End Using
+            End Using
 
         Catch ex As Exception
             sSQLresultVal = ""

@@ -41,6 +41,7 @@ Public Class StartupTests
         Assert.False(fnControlsSetup(sMsg))
         Assert.True(gAppVars.bAppLoadError)
         Assert.True(CBool(GetType(clsAppSetting).GetField(sFlag).GetValue(gAppVars)))
+        Assert.Equal(sContent, If(File.Exists(SettingsFile), File.ReadAllText(SettingsFile), Nothing))
         frm.Dispose()
     End Sub
 
