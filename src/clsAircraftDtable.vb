@@ -119,7 +119,7 @@ Public Class clsAircraftDtable
                 newRow("ModeS") = oRow("ModeS")
                 ' MODESFLAG and Country Image
                 If gAppVars.bCountryLogosEnabled = True Then
-                    sImageFileName = colCountries.CountryFile_UC_NO_EXTENSTION(CType(newRow("ModeS"), String))
+                    sImageFileName = colCountries.CountryFile_UC_NO_EXTENSION(CType(newRow("ModeS"), String))
                     newRow("ModeSFlagImage") = dtImageGridCountry.fn_DT_ImageFromKey(sImageFileName)
                 End If
                 newRow("ModeSCountry") = oRow("modescountry")

@@ -46,7 +46,7 @@ Public Class clsCountry
     ''' Returns the upper-case flag file name without ".BMP". Returns "Unknown" when no mask
     ''' matches, or "Error" after showing a message box.
     ''' </summary>
-    Public Function CountryFile_UC_NO_EXTENSTION(ByVal sModeShex As String) As String
+    Public Function CountryFile_UC_NO_EXTENSION(ByVal sModeShex As String) As String
         '******************************************************
         'Get Country from Mode-S Hex passed as parameter 
         '******************************************************
@@ -84,7 +84,7 @@ Public Class clsCountry
             sModeSCountry = "Error"
             MessageBox.Show(ex.Message & " in clsCountry.CountryFile_UC_NO_EXTENSION", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            CountryFile_UC_NO_EXTENSTION = sModeSCountry
+            CountryFile_UC_NO_EXTENSION = sModeSCountry
         End Try
 
     End Function

@@ -223,14 +223,14 @@ Public Class clsImageDtable
                         dr("IndexNo") = lKey 'create it
                         dr("ImageKey") = stImageBmpFile
 
-                        Dim bmp2 As Bitmap
+                        Dim bmpFile As Bitmap
                         ' Image.FromFile keeps the file locked until the image is disposed.
                         ' Copying into a new Bitmap and disposing the original frees the file
                         ' while the table keeps the copy.
-                        bmp2 = CType(Image.FromFile(IO.Path.Combine(sImagesFolder, sFileName)), Bitmap)
+                        bmpFile = CType(Image.FromFile(IO.Path.Combine(sImagesFolder, sFileName)), Bitmap)
 
-                        dr("Pic") = New Bitmap(bmp2)
-                        bmp2.Dispose()
+                        dr("Pic") = New Bitmap(bmpFile)
+                        bmpFile.Dispose()
 
                         dr("ImageKeyProper") = stProperName
                         dr("ImageBmpFile") = sFileName

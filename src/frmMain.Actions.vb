@@ -6,7 +6,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
-        Dim shapecount As Integer
+        Dim iForm As Integer
 
         ' When the settings XML failed to load or is bad, End stops the process at once, with no
         ' shutdown prompt, no layout save and no connection close.
@@ -45,10 +45,10 @@ Partial Public Class frmMain
         If dtAircraftList IsNot Nothing Then dtAircraftList = Nothing
 
         'close any other unclosed forms
-        For shapecount = My.Application.OpenForms.Count - 1 To 0 Step -1
+        For iForm = My.Application.OpenForms.Count - 1 To 0 Step -1
             ' This form is skipped because it is the one already closing.
-            If My.Application.OpenForms(shapecount) IsNot Me Then
-                My.Application.OpenForms(shapecount).Close()
+            If My.Application.OpenForms(iForm) IsNot Me Then
+                My.Application.OpenForms(iForm).Close()
             End If
         Next
 

@@ -62,7 +62,7 @@ Partial Class frmMain
     Friend WithEvents TypeImage As System.Windows.Forms.DataGridViewImageColumn
     Friend WithEvents Type As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents SerialNo As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents PopularNaame As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PopularName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GenericName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents AircraftClass As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Engines As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -70,10 +70,10 @@ Partial Public Class frmMain
             ' The SQL setup and the window restore are gated only on bAppLoadError, so they still
             ' run after an image loader has left a message.
             frmSplash.SetLabel_ThreadSafe("Initialising app SQL settings...")
-            Dim qqq As New clsAircraftAllColsRow
+            Dim aircraftRow As New clsAircraftAllColsRow
             ' gAircraftFields is filled from a fresh row instance before setAircraftAllColsSql is
             ' called.
-            gAircraftFields = qqq.AircraftFields
+            gAircraftFields = aircraftRow.AircraftFields
             Call setAircraftAllColsSql()
             Call subWindowRestore()
         End If

@@ -64,7 +64,7 @@ Partial Class frmMain
         Me.TypeImage = New System.Windows.Forms.DataGridViewImageColumn()
         Me.Type = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.SerialNo = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.PopularNaame = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.PopularName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GenericName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.AircraftClass = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Engines = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -291,7 +291,7 @@ Partial Class frmMain
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.DataGridX.BackgroundColor = System.Drawing.SystemColors.Control
         Me.DataGridX.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.DataGridX.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.AircraftID, Me.FirstCreated, Me.LastModified, Me.ModeS, Me.CountryImage, Me.ModeSCountry, Me.Country, Me.Registration, Me.CurrentRegDate, Me.PreviousID, Me.FirstRegDate, Me.Status, Me.DeRegDate, Me.Manufacturer, Me.ICAOTypeCode, Me.TypeImage, Me.Type, Me.SerialNo, Me.PopularNaame, Me.GenericName, Me.AircraftClass, Me.Engines, Me.OwnershipStatus, Me.RegisteredOwners, Me.MTOW, Me.TotalHours, Me.YearBuilt, Me.CofACategory, Me.CofAExpiry, Me.UserNotes, Me.Interested, Me.UserTag, Me.InfoURL, Me.PictureURL1, Me.PictureURL2, Me.PictureURL3, Me.UserBool1image, Me.UserBool2image, Me.UserBool3image, Me.UserBool4image, Me.UserBool5image, Me.UserString1, Me.UserString2, Me.UserString3, Me.UserString4, Me.UserString5, Me.UserInt1, Me.UserInt2, Me.UserInt3, Me.UserInt4, Me.UserInt5, Me.OperatorFlagCode, Me.OperatorImage})
+        Me.DataGridX.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.AircraftID, Me.FirstCreated, Me.LastModified, Me.ModeS, Me.CountryImage, Me.ModeSCountry, Me.Country, Me.Registration, Me.CurrentRegDate, Me.PreviousID, Me.FirstRegDate, Me.Status, Me.DeRegDate, Me.Manufacturer, Me.ICAOTypeCode, Me.TypeImage, Me.Type, Me.SerialNo, Me.PopularName, Me.GenericName, Me.AircraftClass, Me.Engines, Me.OwnershipStatus, Me.RegisteredOwners, Me.MTOW, Me.TotalHours, Me.YearBuilt, Me.CofACategory, Me.CofAExpiry, Me.UserNotes, Me.Interested, Me.UserTag, Me.InfoURL, Me.PictureURL1, Me.PictureURL2, Me.PictureURL3, Me.UserBool1image, Me.UserBool2image, Me.UserBool3image, Me.UserBool4image, Me.UserBool5image, Me.UserString1, Me.UserString2, Me.UserString3, Me.UserString4, Me.UserString5, Me.UserInt1, Me.UserInt2, Me.UserInt3, Me.UserInt4, Me.UserInt5, Me.OperatorFlagCode, Me.OperatorImage})
         Me.DataGridX.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnF2
         Me.DataGridX.Location = New System.Drawing.Point(392, 63)
         Me.DataGridX.MultiSelect = False
@@ -484,15 +484,15 @@ Partial Class frmMain
         Me.SerialNo.Name = "SerialNo"
         Me.SerialNo.ReadOnly = True
         '
-        'PopularNaame
+        'PopularName
         '
-        Me.PopularNaame.DataPropertyName = "PopularName"
+        Me.PopularName.DataPropertyName = "PopularName"
         DataGridViewCellStyle43.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle43.NullValue = Nothing
-        Me.PopularNaame.DefaultCellStyle = DataGridViewCellStyle43
-        Me.PopularNaame.HeaderText = "PopularName"
-        Me.PopularNaame.Name = "PopularNaame"
-        Me.PopularNaame.ReadOnly = True
+        Me.PopularName.DefaultCellStyle = DataGridViewCellStyle43
+        Me.PopularName.HeaderText = "PopularName"
+        Me.PopularName.Name = "PopularName"
+        Me.PopularName.ReadOnly = True
         '
         'GenericName
         '

@@ -298,25 +298,25 @@ ExitPoint:
 
 
         Dim bReturn As Boolean = False
-        Dim sAIccraftAllColsSql As String
+        Dim sAircraftAllColsSql As String
 
 
         Try
 
             bReturn = True
 
-            sAIccraftAllColsSql = "Select "
+            sAircraftAllColsSql = "Select "
             ' Null text columns come back as ''. Flag columns come back as '' when null, otherwise
             ' as abs of the value. The userint columns are cast to TEXT so '' and numbers share
             ' one type. Column type is read as actype.
-            sAIccraftAllColsSql = sAIccraftAllColsSql & " aircraftid, firstcreated, lastmodified, modes, ifnull(modescountry,'') as modescountry, ifnull(country,'') as country, ifnull(registration,'') as registration, ifnull(currentregdate,'') as currentregdate, ifnull(previousid,'') as previousid, ifnull(firstregdate,'') as firstregdate, ifnull(status,'') as status, ifnull(deregdate,'') as deregdate, ifnull(manufacturer,'') as manufacturer, ifnull(icaotypecode,'') as icaotypecode, ifnull(type,'') as actype, ifnull(SerialNo,'') as serialno, ifnull(popularname,'') as popularname, ifnull(genericname,'') as genericname, ifnull(aircraftclass,'') as aircraftclass, ifnull(engines,'') as engines, ifnull(ownershipstatus,'') as ownershipstatus, ifnull(registeredowners,'') as registeredowners, ifnull(mtow,'') as mtow, ifnull(totalhours,'') as totalhours, ifnull(yearbuilt,'') as yearbuilt, ifnull(cofacategory,'') as cofacategory, ifnull(cofaexpiry,'') as cofaexpiry, ifnull(usernotes,'') as usernotes, case when interested Is Null then '' else abs(interested) end as interested, ifnull(usertag,'') as usertag, ifnull(infourl,'') as infourl, ifnull(pictureurl1,'') as pictureurl1, ifnull(pictureurl2,'') as pictureurl2, ifnull(pictureurl3,'') as pictureurl3, case when userbool1 Is Null then '' else abs(userbool1) end as userbool1, case when userbool2 Is Null then '' else abs(userbool2) end as userbool2, case when userbool3 Is Null then '' else abs(userbool3) end as userbool3, case when userbool4 Is Null then '' else abs(userbool4) end as userbool4, case when userbool5 Is Null then '' else abs(userbool5) end as userbool5, ifnull(userstring1,'') as userstring1, ifnull(userstring2,'') as userstring2, ifnull(userstring3,'') as userstring3, ifnull(userstring4,'') as userstring4, ifnull(userstring5,'') as userstring5, cast(ifnull(userint1,'') as TEXT) as userint1, cast(ifnull(userint2,'') as TEXT) as userint2, cast(ifnull(userint3,'') as TEXT) as userint3, cast(ifnull(userint4,'') as TEXT) as userint4, cast(ifnull(userint5,'') as TEXT) as userint5, ifnull(operatorflagcode,'') as operatorflagcode"
+            sAircraftAllColsSql = sAircraftAllColsSql & " aircraftid, firstcreated, lastmodified, modes, ifnull(modescountry,'') as modescountry, ifnull(country,'') as country, ifnull(registration,'') as registration, ifnull(currentregdate,'') as currentregdate, ifnull(previousid,'') as previousid, ifnull(firstregdate,'') as firstregdate, ifnull(status,'') as status, ifnull(deregdate,'') as deregdate, ifnull(manufacturer,'') as manufacturer, ifnull(icaotypecode,'') as icaotypecode, ifnull(type,'') as actype, ifnull(SerialNo,'') as serialno, ifnull(popularname,'') as popularname, ifnull(genericname,'') as genericname, ifnull(aircraftclass,'') as aircraftclass, ifnull(engines,'') as engines, ifnull(ownershipstatus,'') as ownershipstatus, ifnull(registeredowners,'') as registeredowners, ifnull(mtow,'') as mtow, ifnull(totalhours,'') as totalhours, ifnull(yearbuilt,'') as yearbuilt, ifnull(cofacategory,'') as cofacategory, ifnull(cofaexpiry,'') as cofaexpiry, ifnull(usernotes,'') as usernotes, case when interested Is Null then '' else abs(interested) end as interested, ifnull(usertag,'') as usertag, ifnull(infourl,'') as infourl, ifnull(pictureurl1,'') as pictureurl1, ifnull(pictureurl2,'') as pictureurl2, ifnull(pictureurl3,'') as pictureurl3, case when userbool1 Is Null then '' else abs(userbool1) end as userbool1, case when userbool2 Is Null then '' else abs(userbool2) end as userbool2, case when userbool3 Is Null then '' else abs(userbool3) end as userbool3, case when userbool4 Is Null then '' else abs(userbool4) end as userbool4, case when userbool5 Is Null then '' else abs(userbool5) end as userbool5, ifnull(userstring1,'') as userstring1, ifnull(userstring2,'') as userstring2, ifnull(userstring3,'') as userstring3, ifnull(userstring4,'') as userstring4, ifnull(userstring5,'') as userstring5, cast(ifnull(userint1,'') as TEXT) as userint1, cast(ifnull(userint2,'') as TEXT) as userint2, cast(ifnull(userint3,'') as TEXT) as userint3, cast(ifnull(userint4,'') as TEXT) as userint4, cast(ifnull(userint5,'') as TEXT) as userint5, ifnull(operatorflagcode,'') as operatorflagcode"
             ' The three image-text columns repeat source columns under their own names, and
             ' countriesdatcountry is always ''.
-            sAIccraftAllColsSql = sAIccraftAllColsSql & ", ifnull(ModeSCountry,'') as countryimagetext, ifnull(operatorflagcode,'') as operatorimagetext, ifnull(icaotypecode,'') as typeimagetext"
-            sAIccraftAllColsSql = sAIccraftAllColsSql & ", '' as countriesdatcountry"
-            sAIccraftAllColsSql = sAIccraftAllColsSql & "  FROM Aircraft "
+            sAircraftAllColsSql = sAircraftAllColsSql & ", ifnull(ModeSCountry,'') as countryimagetext, ifnull(operatorflagcode,'') as operatorimagetext, ifnull(icaotypecode,'') as typeimagetext"
+            sAircraftAllColsSql = sAircraftAllColsSql & ", '' as countriesdatcountry"
+            sAircraftAllColsSql = sAircraftAllColsSql & "  FROM Aircraft "
 
-            gAppVars.sSBSaircraftAllColsSql = sAIccraftAllColsSql
+            gAppVars.sSBSaircraftAllColsSql = sAircraftAllColsSql
 
 
         Catch ex As Exception

@@ -9,7 +9,7 @@ Public Class ReferenceTests
         Dim frm As frmMain = StartMain(NewStandIn(), bImages:=True)
 
         Assert.Equal("", CStr(PrivateField(frm, "msLoadMessage")))
-        Assert.Equal("UNITED_KINGDOM", colCountries.CountryFile_UC_NO_EXTENSTION("4007F1"))
+        Assert.Equal("UNITED_KINGDOM", colCountries.CountryFile_UC_NO_EXTENSION("4007F1"))
         Assert.Equal(8, dtImageGridCountry.Rows.Count)
         Assert.True(dtImageGridType.fn_DT_ImageExists("A320"))
         Assert.True(dtImageGridOper.fn_DT_ImageExists("BAW"))
@@ -72,7 +72,7 @@ Public Class ReferenceTests
         Assert.True(gAppVars.bCountryLogosEnabled)
         Assert.Equal(Path.Combine(sFolder, "BMPFlags"), gAppVars.sCountryFolder)
         Assert.Equal(8, dtImageGridCountry.Rows.Count)
-        Assert.Equal("IRELAND", colCountries.CountryFile_UC_NO_EXTENSTION("4CA2D1"))
+        Assert.Equal("IRELAND", colCountries.CountryFile_UC_NO_EXTENSION("4CA2D1"))
         Dim xml As String = File.ReadAllText(SettingsFile)
         Assert.Contains("<BaseStationDefaults>YES</BaseStationDefaults>", xml)
         Assert.Contains("<OpersLogosEnabled>YES</OpersLogosEnabled>", xml)
@@ -119,10 +119,10 @@ Public Class ReferenceTests
         Dim sErr As String = ""
 
         Assert.True(countries.LoadFile(sFile, sErr))
-        Assert.Equal("NARROW", countries.CountryFile_UC_NO_EXTENSTION("4CA2D1"))
-        Assert.Equal("WIDE", countries.CountryFile_UC_NO_EXTENSTION("4C0001"))
+        Assert.Equal("NARROW", countries.CountryFile_UC_NO_EXTENSION("4CA2D1"))
+        Assert.Equal("WIDE", countries.CountryFile_UC_NO_EXTENSION("4C0001"))
         Assert.Equal("narrow.bmp", countries.CountryName("4CAFFF"))
-        Assert.Equal("Unknown", countries.CountryFile_UC_NO_EXTENSTION("E48BCE"))
+        Assert.Equal("Unknown", countries.CountryFile_UC_NO_EXTENSION("E48BCE"))
 
         Dim sName As String = "", sDatFile As String = "", lIndex As Long, sRec As String = "", pic As Drawing.Image = Nothing
         Assert.True(countries.CountryDatNameFileAndPic("4CA2D1", sName, sDatFile, lIndex, sRec, pic))
