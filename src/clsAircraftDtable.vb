@@ -5,8 +5,7 @@ Public Class clsAircraftDtable
 
     Public Sub New()
         Me.Clear()
-        Dim checkit As Boolean
-        checkit = fnCreateAircraftTable()
+        fnCreateAircraftTable()
     End Sub    '  Sub New
 
     Public Function fnCreateAircraftTable() As Boolean

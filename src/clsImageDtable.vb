@@ -25,7 +25,7 @@ Public Class clsImageDtable
 
         PrimaryKey = New DataColumn() {Columns("ImageKey")}
 
-        Me.DefaultView.Sort = "ImageKey" & " " & "ASC"
+        Me.DefaultView.Sort = "ImageKey ASC"
         lNextIndexNo = 0
 
         sTypeOfImages = stTypeOfImages

@@ -57,10 +57,10 @@ Public Class clsWindoze
             If hWndWin.Equals(IntPtr.Zero) Then
                 WindowHandle = -1
             Else
-                ' &H100 and &H101 are WM_KEYDOWN and WM_KEYUP, and 116 is the F5 virtual-key code.
-                ' PostMessage queues them without waiting, and its result is not checked.
-                PostMessage(hWndWin, &H100, 116, 0)     'F5 Keydown 
-                PostMessage(hWndWin, &H101, 116, 0)     'F5 KeyUp 
+                ' &H100 and &H101 are WM_KEYDOWN and WM_KEYUP. PostMessage queues them without
+                ' waiting, and its result is not checked.
+                PostMessage(hWndWin, &H100, Keys.F5, 0)     'F5 Keydown 
+                PostMessage(hWndWin, &H101, Keys.F5, 0)     'F5 KeyUp 
             End If
 
         Catch ex As Exception

@@ -16,8 +16,6 @@ Partial Public Class frmAircraftMaintListBasic
 
         Dim sModeS As String = ""
 
-        Dim frmAcVar As New clsAircraftAllColsRow
-
         Try
             sfnError = ""
             sModeS = txtModeS.Text

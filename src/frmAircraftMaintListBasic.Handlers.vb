@@ -74,10 +74,6 @@ Partial Public Class frmAircraftMaintListBasic
         Dim bWarned As Boolean = False
 
         Dim yesNoDefault As MessageBoxDefaultButton
-        ' 256 and 0 are the values of MessageBoxDefaultButton.Button2 and Button1; in a Yes/No box
-        ' Button2 is No, so these select which answer Enter picks.
-        Dim MsgBoxNo As Integer = 256
-        Dim MsgBoxYes As Integer = 0
 
         Try
             ' Check values entered
@@ -127,9 +123,9 @@ Partial Public Class frmAircraftMaintListBasic
             If bWarned = True Then
                 ' Any warning makes No the default answer, so pressing Enter on the confirm box
                 ' cancels instead of saving a doubtful record.
-                yesNoDefault = MsgBoxNo
+                yesNoDefault = MessageBoxDefaultButton.Button2
             Else
-                yesNoDefault = MsgBoxYes
+                yesNoDefault = MessageBoxDefaultButton.Button1
             End If
 
             If MessageBox.Show("Confirm update this aircraft in the BaseStation.sqb ?", "Confirm", MessageBoxButtons.YesNo, MessageBoxIcon.Question, yesNoDefault) = Windows.Forms.DialogResult.No Then

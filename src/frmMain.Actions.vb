@@ -189,7 +189,7 @@ Partial Public Class frmMain
                     FileClose(1)
                     ' The window is hidden so no console flashes while the batch file hands the
                     ' PDF to its associated program.
-                    Dim pid As Double = Process.Start(New ProcessStartInfo(batchfile) With {.WindowStyle = ProcessWindowStyle.Hidden}).Id
+                    Process.Start(New ProcessStartInfo(batchfile) With {.WindowStyle = ProcessWindowStyle.Hidden})
                 Else
                     MessageBox.Show("User Guide pdf document is missing!", _
                             gAppVars.AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -279,8 +279,6 @@ Partial Public Class frmMain
             mnuCTX_ColumnSelection_Save()
             Exit Sub
         ElseIf menuItem.Name = "_ctxGX_100" Then        ' CANCEL
-            If bctxGXselchange Then
-            End If
             bctxGXclose = True
             ctx_mnuGX.Close()
             mnuCTX_ColumnSelection_Cancel()
@@ -332,7 +330,7 @@ Partial Public Class frmMain
             ' The stored value is width, visible flag and display index, for example "120,1,4" for
             ' a visible column 120 wide shown fifth.
             SaveXMLsetting("DataGridX", "Col" & CStr(iCol), _
-                            CStr(DataGridX.Columns(iCol).Width & ",") & IIf(DataGridX.Columns(iCol).Visible = True, "1", "0") & "," & DataGridX.Columns(iCol).DisplayIndex, True)
+                            DataGridX.Columns(iCol).Width & "," & IIf(DataGridX.Columns(iCol).Visible = True, "1", "0") & "," & DataGridX.Columns(iCol).DisplayIndex, True)
 
         Next
 
@@ -599,7 +597,7 @@ Partial Public Class frmMain
                     'Warn if the Query will return more rows than gAppVars.lSelectTopAircraftRows
                     If gAppVars.lSelectTopAircraftRows > 0 Then
                         If CInt(sRowCount) > gAppVars.lSelectTopAircraftRows Then
-                            MessageBox.Show("The Query will return the First " & CInt(gAppVars.lSelectTopAircraftRows).ToString("N0") & " of the " & CInt(sRowCount).ToString("N0") & " rows found", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show("The Query will return the First " & gAppVars.lSelectTopAircraftRows.ToString("N0") & " of the " & CInt(sRowCount).ToString("N0") & " rows found", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If
                     bQueryOK = True
@@ -751,7 +749,7 @@ Partial Public Class frmMain
             ' write each one straight back to the settings file.
             If Not bFormNew Then
                 SaveXMLsetting("DataGridX", "Col" & CStr(e.Column.Index), _
-                      CStr(e.Column.Width & ",") & IIf(e.Column.Visible = True, "1", "0") & "," & e.Column.DisplayIndex, True)
+                      e.Column.Width & "," & IIf(e.Column.Visible = True, "1", "0") & "," & e.Column.DisplayIndex, True)
             End If
         Catch ex As Exception
         End Try
@@ -765,7 +763,7 @@ Partial Public Class frmMain
             ' the form is loading.
             If Not bFormNew Then
                 SaveXMLsetting("DataGridX", "Col" & CStr(e.Column.Index), _
-                      CStr(e.Column.Width & ",") & IIf(e.Column.Visible = True, "1", "0") & "," & e.Column.DisplayIndex, True)
+                      e.Column.Width & "," & IIf(e.Column.Visible = True, "1", "0") & "," & e.Column.DisplayIndex, True)
             End If
         Catch ex As Exception
         End Try

@@ -61,8 +61,7 @@ Module modControls
             XMLcontrolsLoad()
         End If
 
-        Dim sTemp As String = XMLcontrols.GetSettingXML(sXMLsection, sItemKey, sDefaultValue, bDefaultUsed)
-        Return sTemp
+        Return XMLcontrols.GetSettingXML(sXMLsection, sItemKey, sDefaultValue, bDefaultUsed)
 
     End Function
 
@@ -74,8 +73,7 @@ Module modControls
             XMLcontrolsLoad()
         End If
 
-        Dim sTemp As String = XMLcontrols.GetSettingXMLdontAdd(sXMLsection, sItemKey, sDefaultValue, bDefaultUsed)
-        Return sTemp
+        Return XMLcontrols.GetSettingXMLdontAdd(sXMLsection, sItemKey, sDefaultValue, bDefaultUsed)
     End Function
 
     Public Sub SaveXMLsetting(ByVal sXMLsection As String, ByVal sItemKey As String, _

@@ -450,7 +450,7 @@ ExitPoint:
             Dim reader As SQLiteDataReader = command.ExecuteReader()
 
             While reader.Read
-                If UCase(CStr((reader.Item("name")).ToString)) = sCheckColFn Then
+                If UCase(reader.Item("name").ToString) = sCheckColFn Then
                     bReturn = True
                     Exit While
                 End If
